@@ -47,7 +47,7 @@ Public Class VerticalLabel
     <Category("Verticallabel")> _
     Public Overrides Property Text() As String
         Get
-            Return labelText
+            Return If(labelText, String.Empty)
         End Get
         Set(ByVal Value As String)
             ' The value is kept only in labelText, which OnPaint reads, so it must invalidate to
