@@ -191,7 +191,7 @@ Public Class DSOXMLReader
                             iOffset = 200
                         End If
 
-                        Dim scopeColour As System.Drawing.Color = moTraceConfigs(iSelectStage).ScopeColour
+                        Dim scopeColour As System.Drawing.Color = moTraceConfigs(iSelectStage).LAColour
 
                         Using SelectPen As New Pen(scopeColour, 1)
 

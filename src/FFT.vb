@@ -42,10 +42,12 @@ Public Class FFT
     ''' <param name="x">Input data array to perform the FFT on</param>
     ''' <remarks></remarks>
     Public Shared Function Transform(ByRef x() As Double) As FFTResults
-        ' The last three input elements are ignored. The butterfly indexing assumes n is a power
-        ' of two. For example, 1027 elements give n = 1024 and nu = 10.
+        ' The last three input elements are ignored, and the transform runs over the largest power
+        ' of two that is left, as the butterfly indexing needs. For example, 1027 or 1500
+        ' elements give n = 1024 and nu = 10.
         n = x.Length - 3
         nu = Math.Truncate(Math.Log(n) / Math.Log(2))
+        n = 1 << nu
 
         Dim n2 As Integer = n \ 2
         Dim nu1 As Integer = nu - 1
