@@ -17,7 +17,7 @@ Public Class FileConversions
 #Region "Enumerations and Structures"
 
     ''' <summary>
-    ''' XML has no branch in Save, so asking for it returns Status True and writes no file.
+    ''' XML writes the capture again in the layout SampleLoader.LoadXMLFile reads.
     ''' </summary>
     Enum ExportTypes
         XML = 1
@@ -80,25 +80,25 @@ Public Class FileConversions
                     sbMYSB.Append("% Generated from " & moCapturedData.ProfileInfo.Filename & vbLf & vbLf)
 
                     sbMYSB.Append("% Profile variables" & vbLf)
-                    sbMYSB.Append("attenuation  = " & moCapturedData.ProfileInfo.attenuation.Formatted & ";" & vbLf)
+                    sbMYSB.Append("attenuation  = '" & moCapturedData.ProfileInfo.attenuation.Formatted & "';" & vbLf)
                     sbMYSB.Append("fileNumber   = '" & moCapturedData.ProfileInfo.fileNumber & "';" & vbLf)
                     sbMYSB.Append("firmware     = '" & moCapturedData.ProfileInfo.firmware & "';" & vbLf)
                     sbMYSB.Append("sampleCount  = " & moCapturedData.ProfileInfo.sampleCount & ";" & vbLf)
                     ' sampleDiv may be Nothing. The variable is then left out of the script, and
                     ' nothing later in the script refers to it.
                     If (Not moCapturedData.ProfileInfo.sampleDiv Is Nothing) Then
-                        sbMYSB.Append("sampleDiv    = " & moCapturedData.ProfileInfo.sampleDiv.Formatted & ";" & vbLf)
+                        sbMYSB.Append("sampleDiv    = '" & moCapturedData.ProfileInfo.sampleDiv.Formatted & "';" & vbLf)
                     End If
-                    sbMYSB.Append("timeDiv      = " & moCapturedData.ProfileInfo.timeDiv.Formatted & ";" & vbLf)
+                    sbMYSB.Append("timeDiv      = '" & moCapturedData.ProfileInfo.timeDiv.Formatted & "';" & vbLf)
                     sbMYSB.Append("timeRange    = " & moCapturedData.ProfileInfo.timeRange & ";" & vbLf)
                     sbMYSB.Append("triggerIndex = " & moCapturedData.ProfileInfo.triggerIndex & ";" & vbLf)
                     sbMYSB.Append("triggerKind  = '" & moCapturedData.ProfileInfo.triggerKind.ToString & "';" & vbLf)
-                    sbMYSB.Append("triggerLevel = " & moCapturedData.ProfileInfo.triggerLevel.Formatted & ";" & vbLf)
+                    sbMYSB.Append("triggerLevel = '" & moCapturedData.ProfileInfo.triggerLevel.Formatted & "';" & vbLf)
                     sbMYSB.Append("triggerMode  = '" & moCapturedData.ProfileInfo.triggerMode.ToString & "';" & vbLf)
-                    sbMYSB.Append("triggerSens  = " & moCapturedData.ProfileInfo.triggerSensitivity.Formatted & ";" & vbLf & vbLf)
+                    sbMYSB.Append("triggerSens  = '" & moCapturedData.ProfileInfo.triggerSensitivity.Formatted & "';" & vbLf & vbLf)
 
                     ' Output the first input range data
-                    sbMYSB.Append("% Data series" & vbLf & "points = [ ...")
+                    sbMYSB.Append("% Data series" & vbLf & "points = [ ..." & vbLf)
                     ' Each point becomes one row "Seq, Val;" ending in "...", so MATLAB reads a
                     ' two-column matrix. For example, Seq 10 and Val 0.5 give a tab, "10,", a tab,
                     ' "0.5;", a tab and "...".
@@ -244,21 +244,21 @@ Public Class FileConversions
                     sbMYSB.Append(vbCrLf)
 
                     sbMYSB.Append("# Profile variables" & vbCrLf)
-                    sbMYSB.Append("originalFile = " & moCapturedData.ProfileInfo.Filename & vbCrLf)
-                    sbMYSB.Append("attenuation  = " & moCapturedData.ProfileInfo.attenuation.Formatted & vbCrLf)
+                    sbMYSB.Append("originalFile = '" & moCapturedData.ProfileInfo.Filename & "'" & vbCrLf)
+                    sbMYSB.Append("attenuation  = '" & moCapturedData.ProfileInfo.attenuation.Formatted & "'" & vbCrLf)
                     sbMYSB.Append("fileNumber   = '" & moCapturedData.ProfileInfo.fileNumber & "'" & vbCrLf)
                     sbMYSB.Append("firmware     = '" & moCapturedData.ProfileInfo.firmware & "'" & vbCrLf)
                     sbMYSB.Append("sampleCount  = " & moCapturedData.ProfileInfo.sampleCount & vbCrLf)
                     If (Not moCapturedData.ProfileInfo.sampleDiv Is Nothing) Then
-                        sbMYSB.Append("sampleDiv    = " & moCapturedData.ProfileInfo.sampleDiv.Formatted & vbCrLf)
+                        sbMYSB.Append("sampleDiv    = '" & moCapturedData.ProfileInfo.sampleDiv.Formatted & "'" & vbCrLf)
                     End If
-                    sbMYSB.Append("timeDiv      = " & moCapturedData.ProfileInfo.timeDiv.Formatted & vbCrLf)
+                    sbMYSB.Append("timeDiv      = '" & moCapturedData.ProfileInfo.timeDiv.Formatted & "'" & vbCrLf)
                     sbMYSB.Append("timeRange    = " & moCapturedData.ProfileInfo.timeRange & vbCrLf)
                     sbMYSB.Append("triggerIndex = " & moCapturedData.ProfileInfo.triggerIndex & vbCrLf)
                     sbMYSB.Append("triggerKind  = '" & moCapturedData.ProfileInfo.triggerKind.ToString & "'" & vbCrLf)
-                    sbMYSB.Append("triggerLevel = " & moCapturedData.ProfileInfo.triggerLevel.ToString & vbCrLf)
+                    sbMYSB.Append("triggerLevel = '" & moCapturedData.ProfileInfo.triggerLevel.ToString & "'" & vbCrLf)
                     sbMYSB.Append("triggerMode  = '" & moCapturedData.ProfileInfo.triggerMode.ToString & "'" & vbCrLf)
-                    sbMYSB.Append("triggerSens  = " & moCapturedData.ProfileInfo.triggerSensitivity.Formatted & vbCrLf)
+                    sbMYSB.Append("triggerSens  = '" & moCapturedData.ProfileInfo.triggerSensitivity.Formatted & "'" & vbCrLf)
                     sbMYSB.Append("triggerLow   = 1" & vbCrLf)
                     sbMYSB.Append("triggerHigh  = 1" & vbCrLf)
                     ' The sampling frequency is derived inside the script. For example, 1000
@@ -287,6 +287,7 @@ Public Class FileConversions
                         ' Data rows are the sample index and the value, separated by a tab.
                         sbMYSB.Append(oPoint.Seq & vbTab & oPoint.Val & vbLf)
                     Next
+                    sbMYSB.Append("end" & vbLf)
 
                     ' A missing TriggerLow or TriggerHigh leaves its line at 0.
                     Dim TriggerLevelLow As Double = 0
@@ -318,6 +319,50 @@ Public Class FileConversions
                     Using oStreamWriter As New StreamWriter(Path.ChangeExtension(Filename, strExtension))
                         oStreamWriter.Write(sbMYSB)
                         oStreamWriter.Close()
+                    End Using
+
+                Case ExportTypes.XML
+                    strExtension = "xml"
+
+                    ' SI values are written without the space that Formatted puts before the unit,
+                    ' so that the formatter constructors read them back: "100 mV" as "100mV".
+                    Using objXMLWriter As New System.Xml.XmlTextWriter(Path.ChangeExtension(Filename, strExtension), System.Text.Encoding.UTF8)
+                        objXMLWriter.WriteStartDocument()
+                        objXMLWriter.WriteComment("DSO Nano XML Data Reader Export File")
+                        objXMLWriter.WriteStartElement("Document")
+
+                        With moCapturedData.ProfileInfo
+                            objXMLWriter.WriteStartElement("Profile")
+                            objXMLWriter.WriteElementString("triggerMode", .triggerMode.Formatted)
+                            objXMLWriter.WriteElementString("triggerKind", .triggerKind.Formatted)
+                            objXMLWriter.WriteElementString("triggerLevel", .triggerLevel.Formatted.Replace(" ", String.Empty))
+                            objXMLWriter.WriteElementString("triggerSensitivity", .triggerSensitivity.Formatted.Replace(" ", String.Empty))
+                            objXMLWriter.WriteElementString("attenuation", .attenuation.Formatted)
+                            objXMLWriter.WriteElementString("voltageDiv", .voltageDiv.Formatted.Replace(" ", String.Empty))
+                            objXMLWriter.WriteElementString("timeDiv", .timeDiv.Formatted.Replace(" ", String.Empty))
+                            If (Not .sampleDiv Is Nothing) Then
+                                objXMLWriter.WriteElementString("sampleDiv", .sampleDiv.Formatted.Replace(" ", String.Empty))
+                            End If
+                            objXMLWriter.WriteElementString("firmware", .firmware)
+                            objXMLWriter.WriteElementString("fileNumber", .fileNumber)
+                            objXMLWriter.WriteElementString("triggerIndex", .triggerIndex.ToString)
+                            objXMLWriter.WriteElementString("sampleCount", .sampleCount.ToString)
+                            objXMLWriter.WriteElementString("timeRange", .timeRange.ToString)
+                            objXMLWriter.WriteEndElement()
+                        End With
+
+                        ' The loader takes a point's first child as its sequence number and its
+                        ' last child as its value.
+                        For Each oPoint As SampleLoader.DataPoint In moCapturedData.Traces(0).Value
+                            objXMLWriter.WriteStartElement("Point")
+                            objXMLWriter.WriteElementString("Seq", oPoint.Seq.ToString)
+                            objXMLWriter.WriteElementString("Value", oPoint.Val.ToString)
+                            objXMLWriter.WriteEndElement()
+                        Next
+
+                        ' Closes Document.
+                        objXMLWriter.WriteEndElement()
+                        objXMLWriter.WriteEndDocument()
                     End Using
 
                 Case ExportTypes.CSV
