@@ -211,7 +211,7 @@ Public Class FileConversions
                                 New OleDbParameter("[Original File]", moCapturedData.ProfileInfo.Filename), _
                                                   New OleDbParameter("[File Number]", moCapturedData.ProfileInfo.fileNumber), _
                                                   New OleDbParameter("[Firmware]", moCapturedData.ProfileInfo.firmware), _
-                                                  New OleDbParameter("[Attenuation]", moCapturedData.ProfileInfo.attenuation), _
+                                                  New OleDbParameter("[Attenuation]", moCapturedData.ProfileInfo.attenuation.Formatted), _
                                                   New OleDbParameter("[Sample Count]", moCapturedData.ProfileInfo.sampleCount), _
                                                   New OleDbParameter("[Sample Div]", moCapturedData.ProfileInfo.sampleDiv), _
                                                   New OleDbParameter("[Time Div]", moCapturedData.ProfileInfo.timeDiv), _
