@@ -425,7 +425,7 @@ Public Class DSOXMLReader
             txtOffset.Text = ((200 - Offset.Value) / -volMult).ToString
 
             'update trace cursor information if visible
-            CursorStats.UpdateValues(moCapturedData, ((TraceCursorEnd.Value - TraceCursorStart.Value) * ((timeMult / 1000) * samplePeriod)))
+            CursorStats.UpdateValues(moCapturedData, ((TraceCursorEnd.Value - TraceCursorStart.Value) / (timeMult * samplePeriod)))
 
         Catch ex As Exception
             'catch all errors here

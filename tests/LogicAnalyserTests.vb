@@ -28,7 +28,7 @@ Public Class LogicAnalyserTests
         For i As Integer = 0 To values.Length - 1
             values(i) = If((i \ 20) Mod 2 = 0, 0.0, 3.3)
         Next
-        Using form As New DSOXMLReader()
+        Using form As New DSOXMLReader With {.StartPosition = FormStartPosition.Manual, .Location = Point.Empty}
             form.Show()
             Assert.Empty(Dialogs.Open(form, Capture.Write(values)))
             form.TabControl1.SelectedIndex = 2
