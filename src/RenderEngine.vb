@@ -140,7 +140,7 @@ Public Class RenderEngine
 
             ' The sample index grows in proportion to the column, so the whole record is
             ' spread across the width.
-            newY = CInt(Truncate(halfpictureheight + (RawSampleData(CInt((RawSampleData.Length / PicWidth) * Column)) * scale)))
+            newY = CInt(Truncate(halfpictureheight + (RawSampleData(CInt(Truncate((RawSampleData.Length / PicWidth) * Column))) * scale)))
 
             ' The first column only sets the start point; each later column draws a segment
             ' from the previous point.
