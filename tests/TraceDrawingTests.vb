@@ -1,12 +1,12 @@
 Imports System.Drawing
 Imports System.Windows.Forms
 
-Public Class LogicAnalyserTests
+Public Class TraceDrawingTests
 
     ''' <summary>
     ''' Counts the pixels of one colour that the panel shows on the screen.
     ''' </summary>
-    Private Shared Function PixelsOf(ByVal panel As Control, ByVal colour As Color) As Integer
+    Friend Shared Function PixelsOf(ByVal panel As Control, ByVal colour As Color) As Integer
         Application.DoEvents()
         Dim count As Integer = 0
         Using shot As New Bitmap(panel.Width, panel.Height)
@@ -35,6 +35,28 @@ Public Class LogicAnalyserTests
             form.TraceConfig1.LAColour = Color.Red
             form.LAInputFrom1.SelectedIndex = 0
             Assert.True(PixelsOf(form.LAScreen, Color.Red) > 100)
+            form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TraceSettingsChangeWhatTheViewsDraw()
+        Dim file As String = Capture.Write(Enumerable.Range(0, 256).Select(Function(i) Math.Sin(i / 3.0)).ToArray())
+        Using form As New DSOXMLReader With {.StartPosition = FormStartPosition.Manual, .Location = Point.Empty}
+            form.Show()
+            form.TraceConfig1.ScopeColour = Color.Magenta
+            form.TraceConfig1.AnalysisColour = Color.Blue
+            Assert.Empty(Dialogs.Open(form, file))
+            Assert.True(PixelsOf(form.Screen, Color.Magenta) > 100)
+            Dim spectrum As Bitmap = CType(form.FFTDisplayMagnitude.Image, Bitmap)
+            Assert.Contains(Enumerable.Range(0, spectrum.Width).Select(Function(x) spectrum.GetPixel(x, spectrum.Height - 1).ToArgb()), Function(c) c = Color.Blue.ToArgb())
+
+            ' A hidden trace is neither drawn nor analysed.
+            form.TraceConfig1.DrawTrace = False
+            form.FFTDisplayMagnitude.Image = Nothing
+            Assert.Empty(Dialogs.Open(form, file))
+            Assert.Equal(0, PixelsOf(form.Screen, Color.Magenta))
+            Assert.Null(form.FFTDisplayMagnitude.Image)
             form.Close()
         End Using
     End Sub
