@@ -59,4 +59,16 @@ Public Class MenuTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DecodeShowsTheSampleTextBytes()
+        Using form As New DSOXMLReader()
+            form.Show()
+            Dialogs.Handle(form, "Button1_Click", EventArgs.Empty)
+            Dim dump() As String = form.bv.Controls(0).Text.Split({Environment.NewLine}, StringSplitOptions.RemoveEmptyEntries)
+            Assert.Equal("00000000  54 68 69 73 20 77 69 6C 6C 20 64 65 6D 6F 6E 73  This will demons", dump(0))
+            Assert.Equal(7, dump.Length)
+            form.Close()
+        End Using
+    End Sub
+
 End Class
