@@ -121,12 +121,12 @@ Public Class DSOValueConverters
                     If mExponent = 0 Then
                         s = "{0:0.###} {2}"
                     Else
-                        s = "{0:0.###e+0} {2}"
+                        s = "{3:0.###e+0} {2}"
                     End If
                 Else
                     s = "{0:0.###} {1}{2}"
                 End If
-                Return String.Format(s, Me.mSigDigs, p, Me.Unit)
+                Return String.Format(s, Me.mSigDigs, p, Me.Unit, Me.Value)
             End Get
             Set(value As String)
                 Dim f As String = value
@@ -153,9 +153,9 @@ Public Class DSOValueConverters
                 ' The prefix must be set first, because the Prefix setter overwrites the
                 ' exponent and the SigDigs setter then adds to it.
                 With Me
-                    ' Prefix text and unit are both lowercased before the unit is removed, so
-                    ' "2.1kHz" leaves "k".
-                    .Prefix = pre.ToLower.Replace(Me.Unit.ToLower, String.Empty)
+                    ' The unit is removed whatever its case and the prefix keeps its own, so
+                    ' "2.1kHz" leaves "k" and "5 MHz" leaves "M"; the space Formatted writes is trimmed.
+                    .Prefix = Regex.Replace(pre, Me.Unit, String.Empty, RegexOptions.IgnoreCase).Trim
                     ' Double.Parse throws FormatException when no digits were found.
                     .SigDigs = Double.Parse(num & sig)
                 End With

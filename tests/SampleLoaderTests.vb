@@ -25,6 +25,16 @@ Public Class SampleLoaderTests
     End Sub
 
     <Fact>
+    Public Sub SettingsTextKeepsItsPrefixAndReadsWhatItWrites()
+        Assert.Equal(5000000.0, New DSOValueConverters.FormatDSOFrequency("5MHz").Value, 6)
+        Assert.Equal(0.005, New DSOValueConverters.FormatDSOFrequency("5mHz").Value, 9)
+        Assert.Equal(2000000000.0, New DSOValueConverters.FormatDSOFrequency("2GHz").Value, 3)
+        Dim shown As String = New DSOValueConverters.FormatDSOTime(0.00002).Formatted
+        Assert.Equal("20 us", shown)
+        Assert.Equal(0.00002, New DSOValueConverters.FormatDSOTime(shown).Value, 12)
+    End Sub
+
+    <Fact>
     Public Sub FileThatIsNotACaptureIsNotValid()
         Dim file As String = Capture.TempFile(".xml")
         IO.File.WriteAllText(file, "<Document><Settings><Offset>1</Offset></Settings></Document>")
