@@ -57,10 +57,10 @@ Public Class DSOXMLReader
         Dim time_range As Double = moCapturedData.ProfileInfo.timeDiv.Value * 1000000
         Dim voltage_range As Double = moCapturedData.ProfileInfo.voltageDiv.Value * 1000
 
-        'find nearest down value
+        'find nearest down value: the leading digit, so 20 uS gives 2 and 500 mV gives 5
 
-        Dim time_mult As Integer = Math.Max(CInt(time_range Mod 10), 1)
-        Dim voltage_mult As Integer = Math.Max(CInt(voltage_range Mod 10), 1)
+        Dim time_mult As Integer = Math.Max(CInt(time_range / 10 ^ Math.Floor(Math.Log10(time_range))), 1)
+        Dim voltage_mult As Integer = Math.Max(CInt(voltage_range / 10 ^ Math.Floor(Math.Log10(voltage_range))), 1)
 
         xScaleKnob.value = time_mult
         yScaleKnob.value = voltage_mult
@@ -131,6 +131,9 @@ Public Class DSOXMLReader
             ' count.
             Try
                 StartPoint.Value = moConfigData.Position
+            Catch ex As Exception
+            End Try
+            Try
                 Offset.Value = moConfigData.Offset
 
             Catch ex As Exception
@@ -196,7 +199,7 @@ Public Class DSOXMLReader
                         Using SelectPen As New Pen(scopeColour, 1)
 
                             'first trace, set inital settings (left side of display)
-                            If (moPointData.Value.Item(StartPoint.Value).Val >= LogicLevel.Value) Then
+                            If (moPointData.Value.Item(LAStartPoint.Value).Val >= LogicLevel.Value) Then
                                 iInitialY = iOffset - 100
                             Else
                                 iInitialY = iOffset - 0
@@ -421,8 +424,8 @@ Public Class DSOXMLReader
 
             txtTimeIndex.Text = (StartPoint.Value * samplePeriod).ToString
             ' This shows the voltage at the panel's middle row. For example, Offset 250 with
-            ' volMult 500 gives (200 - 250) / -500 = 0.1.
-            txtOffset.Text = ((200 - Offset.Value) / -volMult).ToString
+            ' volMult 500 gives (200 - 250) / 500 = -0.1.
+            txtOffset.Text = ((200 - Offset.Value) / volMult).ToString
 
             'update trace cursor information if visible
             CursorStats.UpdateValues(moCapturedData, ((TraceCursorEnd.Value - TraceCursorStart.Value) / (timeMult * samplePeriod)))
@@ -650,12 +653,12 @@ Public Class DSOXMLReader
         DrawTrace()
     End Sub
     Private Sub cmdFindMin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFindMin.Click
-        StartPoint.Value = moCapturedData.MinIndex
+        StartPoint.Value = Math.Min(moCapturedData.MinIndex, StartPoint.Maximum)
         DrawGrid()
         DrawTrace()
     End Sub
     Private Sub cmdFindMax_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFindMax.Click
-        StartPoint.Value = moCapturedData.MaxIndex
+        StartPoint.Value = Math.Min(moCapturedData.MaxIndex, StartPoint.Maximum)
         DrawGrid()
         DrawTrace()
     End Sub
@@ -680,7 +683,8 @@ Public Class DSOXMLReader
         DrawLATrace()
     End Sub
     Private Sub cmdTriggerFind_Click(sender As System.Object, e As System.EventArgs) Handles cmdTriggerFind.Click
-        StartPoint.Value = moCapturedData.ProfileInfo.triggerIndex
+        If (moCapturedData.ProfileInfo Is Nothing) Then Exit Sub
+        StartPoint.Value = Math.Min(moCapturedData.ProfileInfo.triggerIndex, StartPoint.Maximum)
         DrawGrid()
         DrawTrace()
     End Sub
@@ -717,6 +721,7 @@ Public Class DSOXMLReader
                 DisplayProfileData()
                 DrawGrid()
                 DrawLAGrid()
+                DrawLATrace()
                 DrawTrace()
                 DrawFFT()
 

@@ -3,20 +3,33 @@ Imports System.Windows.Forms
 Public Class ScopeViewTests
 
     ''' <summary>
-    ''' 100 samples over 0.01 s, the trigger at index 2 and the maximum at index 37.
+    ''' 100 samples over 0.01 s, the trigger at index 2, the maximum at index 37 and the minimum in
+    ''' the last sample.
     ''' </summary>
     Private Shared Function Capture100() As String
-        Return Capture.Write(Enumerable.Range(0, 100).Select(Function(i) If(i = 37, 2.0, Math.Sin(i / 5.0))).ToArray())
+        Return Capture.Write(Enumerable.Range(0, 100).Select(Function(i) If(i = 37, 2.0, If(i = 99, -2.0, Math.Sin(i / 5.0)))).ToArray())
     End Function
 
     <Fact>
     Public Sub ButtonsMoveTheTraceAndLegendsFollowTheScale()
         Using form As New DSOXMLReader()
             form.Show()
+            ' With nothing loaded the trigger button leaves the trace where it is.
+            Dialogs.Handle(form, "cmdTriggerFind_Click", EventArgs.Empty)
             Assert.Empty(Dialogs.Open(form, Capture100()))
-            ' timeDiv 1 ms and voltageDiv 500 mV pick the 1 - 10 mS and 100-1000 mV scales.
+            ' timeDiv 1 ms and voltageDiv 500 mV pick the 1 - 10 mS and 100-1000 mV scales, with
+            ' the leading digit on the knobs.
             Assert.Equal("1 mS Div", form.HScale.Text)
-            Assert.Equal("100 mV Div", form.vScale.Text)
+            Assert.Equal("500 mV Div", form.vScale.Text)
+
+            ' 50 px above the middle row at 100 px a volt, the middle row lies 0.5 V below zero.
+            form.Offset.Value = 250
+            Dialogs.Handle(form, "Offset_Scroll", EventArgs.Empty)
+            Assert.Equal("-0.5", form.txtOffset.Text)
+
+            ' A minimum in the last sample takes the sample offset as far as it goes.
+            Dialogs.Handle(form, "cmdFindMin_Click", EventArgs.Empty)
+            Assert.Equal(98, form.StartPoint.Value)
 
             Dialogs.Handle(form, "cmdFindMax_Click", EventArgs.Empty)
             Assert.Equal(37, form.StartPoint.Value)
