@@ -811,10 +811,12 @@ Public Class DSOXMLReader
             Dim data As IDataObject = Clipboard.GetDataObject
 
             Application.DoEvents()
-            Dim bmp As New Bitmap(CType(data.GetData(DataFormats.Bitmap), Bitmap))
-            Application.DoEvents()
+            Using bmp As New Bitmap(CType(data.GetData(DataFormats.Bitmap), Bitmap)), sfdImage As New SaveFileDialog With {.Filter = "Bitmap (*.bmp)|*.bmp", .FileName = "Test.bmp"}
+                Application.DoEvents()
 
-            bmp.Save("C:\Carputer\DSO Quad\Development\Export File Reader\DSONanoQuadExportFileReader\bin\Debug\Data Sample\Test.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+                ' The picture is taken first, so the dialog is not in it; the user names the file.
+                If (sfdImage.ShowDialog = DialogResult.OK) Then bmp.Save(sfdImage.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+            End Using
 
         Catch ex As Exception
 
