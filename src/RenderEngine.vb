@@ -67,8 +67,10 @@ Public Class RenderEngine
         Else
             Span = MaxValue - MinValue
         End If
-        ' Data units per pixel row; a span of 90 over 300 rows gives 0.3.
+        ' Data units per pixel row; a span of 90 over 300 rows gives 0.3. A flat spectrum, such
+        ' as a silent input, has no span: every value then lies on the top row.
         yScale = Span / (PicHeight)
+        If (yScale = 0) Then yScale = Double.PositiveInfinity
 
         For column As Integer = 0 To PicWidth - 1
             'check negative infinity, positive infinity and min/max and assign zero if any fail
@@ -105,10 +107,16 @@ Public Class RenderEngine
         DrawingSurface.DrawString("Min: " & MinFreq.ToString(".#") & " Hz (±" & SampleRes.ToString(".#") & ") = " & MinValue.ToString(".###"), LabelFont, brush1, 1, 1)
         DrawingSurface.DrawString("Max: " & MaxFreq.ToString(".#") & " Hz (±" & SampleRes.ToString(".#") & ") = " & MaxValue.ToString(".###"), LabelFont, brush1, 1, 18)
 
-        pictureBox.Image = bitmap
+        ' The picture it replaces is disposed once the box holds the new one.
+        Using previous As Image = pictureBox.Image
+            pictureBox.Image = bitmap
+        End Using
 
         'Dispose of the graphics object
         DrawingSurface.Dispose()
+        brush1.Dispose()
+        pen.Dispose()
+        LabelFont.Dispose()
     End Sub
 
     '''  <summary>
@@ -156,8 +164,12 @@ Public Class RenderEngine
                 StartY = newY
             End If
         Next
-        pictureBox.Image = bitmap
+        ' The picture it replaces is disposed once the box holds the new one.
+        Using previous As Image = pictureBox.Image
+            pictureBox.Image = bitmap
+        End Using
         'Dispose of the graphics object
         DrawingSurface.Dispose()
+        pen.Dispose()
     End Sub
 End Class

@@ -11,9 +11,12 @@ Public Class SpectrumTests
         Return x
     End Function
 
-    <Fact>
-    Public Sub CaptureOf4096PointsDrawsBothSpectra()
-        Dim file As String = Capture.Write(Sine(4096, 40, 4096))
+    <Theory>
+    <InlineData(4096, 40)>
+    <InlineData(1000, 0)>
+    Public Sub CaptureDrawsBothSpectra(ByVal length As Integer, ByVal cycles As Integer)
+        ' No cycles is a silent input, whose spectrum is flat.
+        Dim file As String = Capture.Write(Sine(length, cycles, length))
         Using form As New DSOXMLReader()
             form.Show()
             Assert.Empty(Dialogs.Open(form, file))
