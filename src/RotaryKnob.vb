@@ -119,8 +119,12 @@ Public Class RotaryKnob
     End Sub
 
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
-        knob = New Bitmap(ImageList1.Images("Knob"))
-        e.Graphics.DrawImage(New Bitmap(ImageList1.Images("Back")), 0, 0)
+        ' The image list hands out a new copy on each read: the knob is read once and kept, the
+        ' back is disposed after each paint.
+        If (knob Is Nothing) Then knob = CType(ImageList1.Images("Knob"), Bitmap)
+        Using back As Image = ImageList1.Images("Back")
+            e.Graphics.DrawImage(back, 0, 0)
+        End Using
         e.Graphics.ResetTransform()
         ' 50,50 is the centre of the 100x100 control, so the knob turns about its middle.
         e.Graphics.TranslateTransform(50, 50)
@@ -150,6 +154,7 @@ Public Class RotaryKnob
         KY = (Height / 2)
         If knob1ismoving = False Then
             knobstartangle = (cur_ang)
+            curmouseangle = 0
             ' Atan2 returns -pi to pi. Multiplying by 180/pi and adding 180 maps the pointer to 0
             ' to 360 degrees around the centre.
             mouseangle = CInt(Atan2(e.Y - KY, e.X - KX) * 57.29577951308232) + 180
@@ -167,6 +172,10 @@ Public Class RotaryKnob
             KY = (Height / 2)
             newmouseangle = CInt(Atan2(e.Y - KY, e.X - KX) * 57.29577951308232) + 180
             dt = (newmouseangle - mouseangle)
+            ' Of the turns that give this pointer angle, the one nearest the last move is taken, so
+            ' crossing the left side, where the angle wraps between 0 and 360, turns no full circle.
+            dt += 360 * CInt((curmouseangle - dt) / 360)
+            curmouseangle = dt
             ' The angle moves by the pointer's change from where the drag began, so the knob does
             ' not jump to the pointer.
             angle = (knobstartangle + dt)

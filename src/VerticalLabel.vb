@@ -34,6 +34,9 @@ Public Class VerticalLabel
         ' The text is centred along the height. For example, a height of 100 and a text width of
         ' 40 start it 30 from the bottom.
         e.Graphics.DrawString(labelText, MyBase.Font, myThisSolidBrush, (y - sText.Width) / 2, 0)
+        myPen.Dispose()
+        mySolidBrush.Dispose()
+        myThisSolidBrush.Dispose()
     End Sub
 
     ''' <summary>

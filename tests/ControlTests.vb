@@ -48,6 +48,13 @@ Public Class ControlTests
             Raise(knob, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 50, 100, 0))
             Assert.Equal(1, knob.value)
             Assert.Equal(1, raised.Last())
+
+            ' Dragging up across the left side, where the pointer angle wraps, adds about 40 degrees.
+            Raise(knob, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 60, 0))
+            Raise(knob, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 0, 40, 0))
+            Raise(knob, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 0, 20, 0))
+            Raise(knob, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 20, 0))
+            Assert.Equal(2, knob.value)
         End Using
     End Sub
 
