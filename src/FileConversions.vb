@@ -325,7 +325,7 @@ Public Class FileConversions
                     strExtension = "xml"
 
                     ' SI values are written without the space that Formatted puts before the unit,
-                    ' so that the formatter constructors read them back: "100 mV" as "100mV".
+                    ' as captures hold them: "100 mV" as "100mV".
                     Using objXMLWriter As New System.Xml.XmlTextWriter(Path.ChangeExtension(Filename, strExtension), System.Text.Encoding.UTF8)
                         objXMLWriter.WriteStartDocument()
                         objXMLWriter.WriteComment("DSO Nano XML Data Reader Export File")
