@@ -24,12 +24,12 @@ Partial Class DSOXMLReader
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(DSOXMLReader))
         Me.MainMenu = New System.Windows.Forms.MenuStrip()
-        Me.Open = New System.Windows.Forms.ToolStripMenuItem()
+        Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OpenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveImageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExportDataToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ConfigurationFilesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.OpenToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OpenConfigurationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ofdData = New System.Windows.Forms.OpenFileDialog()
@@ -100,7 +100,7 @@ Partial Class DSOXMLReader
         Me.LogicLevel = New System.Windows.Forms.NumericUpDown()
         Me.Label29 = New System.Windows.Forms.Label()
         Me.Panel3 = New System.Windows.Forms.Panel()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.cmdDecode = New System.Windows.Forms.Button()
         Me.bv = New System.ComponentModel.Design.ByteViewer()
         Me.Label28 = New System.Windows.Forms.Label()
         Me.Label27 = New System.Windows.Forms.Label()
@@ -157,19 +157,19 @@ Partial Class DSOXMLReader
         '
         'MainMenu
         '
-        Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Open, Me.ConfigurationFilesToolStripMenuItem, Me.ViewToolStripMenuItem, Me.AboutToolStripMenuItem})
+        Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ConfigurationFilesToolStripMenuItem, Me.ViewToolStripMenuItem, Me.AboutToolStripMenuItem})
         Me.MainMenu.Location = New System.Drawing.Point(0, 0)
         Me.MainMenu.Name = "MainMenu"
         Me.MainMenu.Size = New System.Drawing.Size(1044, 24)
         Me.MainMenu.TabIndex = 0
         Me.MainMenu.Text = "MenuStrip1"
         '
-        'Open
+        'FileToolStripMenuItem
         '
-        Me.Open.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenToolStripMenuItem, Me.SaveImageToolStripMenuItem, Me.ExportDataToolStripMenuItem})
-        Me.Open.Name = "Open"
-        Me.Open.Size = New System.Drawing.Size(35, 20)
-        Me.Open.Text = "File"
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenToolStripMenuItem, Me.SaveImageToolStripMenuItem, Me.ExportDataToolStripMenuItem})
+        Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
+        Me.FileToolStripMenuItem.Size = New System.Drawing.Size(35, 20)
+        Me.FileToolStripMenuItem.Text = "File"
         '
         'OpenToolStripMenuItem
         '
@@ -191,16 +191,16 @@ Partial Class DSOXMLReader
         '
         'ConfigurationFilesToolStripMenuItem
         '
-        Me.ConfigurationFilesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenToolStripMenuItem1, Me.SaveToolStripMenuItem})
+        Me.ConfigurationFilesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenConfigurationToolStripMenuItem, Me.SaveToolStripMenuItem})
         Me.ConfigurationFilesToolStripMenuItem.Name = "ConfigurationFilesToolStripMenuItem"
         Me.ConfigurationFilesToolStripMenuItem.Size = New System.Drawing.Size(108, 20)
         Me.ConfigurationFilesToolStripMenuItem.Text = "Configuration Files"
         '
-        'OpenToolStripMenuItem1
+        'OpenConfigurationToolStripMenuItem
         '
-        Me.OpenToolStripMenuItem1.Name = "OpenToolStripMenuItem1"
-        Me.OpenToolStripMenuItem1.Size = New System.Drawing.Size(111, 22)
-        Me.OpenToolStripMenuItem1.Text = "Open"
+        Me.OpenConfigurationToolStripMenuItem.Name = "OpenConfigurationToolStripMenuItem"
+        Me.OpenConfigurationToolStripMenuItem.Size = New System.Drawing.Size(111, 22)
+        Me.OpenConfigurationToolStripMenuItem.Text = "Open"
         '
         'SaveToolStripMenuItem
         '
@@ -1006,7 +1006,7 @@ Partial Class DSOXMLReader
         'Panel3
         '
         Me.Panel3.BackColor = System.Drawing.Color.Teal
-        Me.Panel3.Controls.Add(Me.Button1)
+        Me.Panel3.Controls.Add(Me.cmdDecode)
         Me.Panel3.Controls.Add(Me.bv)
         Me.Panel3.ForeColor = System.Drawing.Color.Black
         Me.Panel3.Location = New System.Drawing.Point(217, 336)
@@ -1014,15 +1014,15 @@ Partial Class DSOXMLReader
         Me.Panel3.Size = New System.Drawing.Size(800, 214)
         Me.Panel3.TabIndex = 38
         '
-        'Button1
+        'cmdDecode
         '
-        Me.Button1.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.Button1.Location = New System.Drawing.Point(35, 18)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(86, 54)
-        Me.Button1.TabIndex = 38
-        Me.Button1.Text = "Decode"
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.cmdDecode.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.cmdDecode.Location = New System.Drawing.Point(35, 18)
+        Me.cmdDecode.Name = "cmdDecode"
+        Me.cmdDecode.Size = New System.Drawing.Size(86, 54)
+        Me.cmdDecode.TabIndex = 38
+        Me.cmdDecode.Text = "Decode"
+        Me.cmdDecode.UseVisualStyleBackColor = False
         '
         'bv
         '
@@ -1389,7 +1389,7 @@ Partial Class DSOXMLReader
 
     End Sub
     Friend WithEvents MainMenu As System.Windows.Forms.MenuStrip
-    Friend WithEvents Open As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ofdData As System.Windows.Forms.OpenFileDialog
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
@@ -1441,7 +1441,7 @@ Partial Class DSOXMLReader
     Friend WithEvents txtYScaleKnobValue As System.Windows.Forms.Label
     Friend WithEvents txtXScaleKnobValue As System.Windows.Forms.Label
     Friend WithEvents ConfigurationFilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents OpenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenConfigurationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents txtVoltDiv As System.Windows.Forms.Label
     Friend WithEvents txtTimeDiv As System.Windows.Forms.Label
@@ -1488,7 +1488,7 @@ Partial Class DSOXMLReader
     Friend WithEvents LASigType1 As System.Windows.Forms.ComboBox
     Friend WithEvents bv As System.ComponentModel.Design.ByteViewer
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents cmdDecode As System.Windows.Forms.Button
     Friend WithEvents Label30 As System.Windows.Forms.Label
     Friend WithEvents LogicLevel As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label29 As System.Windows.Forms.Label

@@ -364,8 +364,8 @@ Public Class DSOXMLReader
                             Dim yStart As Integer = 400 - (CInt(moPointData.Value.Item(StartPoint.Value).Val * volMult) + Offset.Value)
                             Dim xStart As Double = 0
                             Dim xEnd As Double = 0
-                            Dim triggerStartFound As Boolean = False
-                            Dim triggerEndFound As Boolean = False
+                            Dim cursorStartFound As Boolean = False
+                            Dim cursorEndFound As Boolean = False
                             Dim yEnd As Integer
 
                             For Xpos As Integer = StartPoint.Value To moCapturedData.ProfileInfo.sampleCount - 1
@@ -376,14 +376,14 @@ Public Class DSOXMLReader
                                     g.DrawLine(TracePen, CInt(xStart), yStart, CInt(xEnd), yEnd)
 
                                     'id start trace cursor point
-                                    If (triggerStartFound = False AndAlso TraceCursorStart.Value >= CInt(xStart) AndAlso TraceCursorStart.Value <= CInt(xEnd)) Then
+                                    If (cursorStartFound = False AndAlso TraceCursorStart.Value >= CInt(xStart) AndAlso TraceCursorStart.Value <= CInt(xEnd)) Then
                                         moCapturedData.CursorStartPoint = moPointData.Value.Item(Xpos)
-                                        triggerStartFound = True
+                                        cursorStartFound = True
                                     End If
 
-                                    If (triggerEndFound = False AndAlso TraceCursorEnd.Value >= CInt(xStart) AndAlso TraceCursorEnd.Value <= CInt(xEnd)) Then
+                                    If (cursorEndFound = False AndAlso TraceCursorEnd.Value >= CInt(xStart) AndAlso TraceCursorEnd.Value <= CInt(xEnd)) Then
                                         moCapturedData.CursorEndPoint = moPointData.Value.Item(Xpos)
-                                        triggerEndFound = True
+                                        cursorEndFound = True
                                     End If
 
                                     'find trigger point
@@ -508,7 +508,7 @@ Public Class DSOXMLReader
                 End Using
 
                 Dim drawpen As Color
-                Dim ScaleXString, mnString As String
+                Dim ScaleXString, ScaleYString As String
 
                 Using p As Pen = New Pen(Color.FromArgb(50, 50, 50), 1)
 
@@ -543,18 +543,18 @@ Public Class DSOXMLReader
                 End Using
 
                 ScaleXString = String.Empty
-                mnString = String.Empty
+                ScaleYString = String.Empty
 
                 If yScale.SelectedItem IsNot Nothing Then
                     Select Case yScale.SelectedIndex
                         ' The suffix is appended to the knob value. For example, knob 2 with index
                         ' 1 reads "2" & "0 mV Div" = "20 mV Div".
-                        Case 0 : mnString = " mV Div"    '1-10 mV
-                        Case 1 : mnString = "0 mV Div"   '10-100 mV
-                        Case 2 : mnString = "00 mV Div"  '100-1000 mV
-                        Case 3 : mnString = " V Div"     '1-10 V
-                        Case 4 : mnString = "0 V Div"    '10-100 V
-                        Case 5 : mnString = "00 V Div"   '100-1000 V
+                        Case 0 : ScaleYString = " mV Div"    '1-10 mV
+                        Case 1 : ScaleYString = "0 mV Div"   '10-100 mV
+                        Case 2 : ScaleYString = "00 mV Div"  '100-1000 mV
+                        Case 3 : ScaleYString = " V Div"     '1-10 V
+                        Case 4 : ScaleYString = "0 V Div"    '10-100 V
+                        Case 5 : ScaleYString = "00 V Div"   '100-1000 V
                     End Select
                 End If
 
@@ -577,7 +577,7 @@ Public Class DSOXMLReader
                     ' centre row (iYVal 0) shows only the unit, because the "####" format turns 0
                     ' into an empty string.
                     Dim iVal As Integer = Math.Abs(iYVal * yScaleKnob.value)
-                    sIntervalText = iVal.ToString("####") & mnString.Replace("Div", String.Empty).Trim
+                    sIntervalText = iVal.ToString("####") & ScaleYString.Replace("Div", String.Empty).Trim
                     Dim oSize As SizeF = g.MeasureString(sIntervalText, Me.Font)
                     g.DrawString(sIntervalText, Me.Font, Brushes.SpringGreen, 0, iHeight - (oSize.Height / 2))
                     iYVal -= 1
@@ -593,7 +593,7 @@ Public Class DSOXMLReader
                 Next
 
                 'update values in panel
-                txtYScaleKnobValue.Text = yScaleKnob.value.ToString & mnString
+                txtYScaleKnobValue.Text = yScaleKnob.value.ToString & ScaleYString
                 vScale.Text = txtYScaleKnobValue.Text
                 txtXScaleKnobValue.Text = xScaleKnob.value.ToString & ScaleXString
                 HScale.Text = txtXScaleKnobValue.Text
@@ -614,7 +614,7 @@ Public Class DSOXMLReader
         CursorStats.Dispose()
 
     End Sub
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub DSOXMLReader_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Force formatting to english culture. 
         Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
@@ -763,7 +763,7 @@ Public Class DSOXMLReader
         End Try
 
     End Sub
-    Private Sub OpenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem1.Click
+    Private Sub OpenConfigurationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenConfigurationToolStripMenuItem.Click
 
         Dim result As DialogResult = ofdConfig.ShowDialog
 
@@ -773,7 +773,7 @@ Public Class DSOXMLReader
         Dim result As DialogResult = sfdConfig.ShowDialog
 
     End Sub
-    Private Sub sfcConfig_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles sfdConfig.FileOk
+    Private Sub sfdConfig_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles sfdConfig.FileOk
 
         Try
 
@@ -896,7 +896,7 @@ Public Class DSOXMLReader
         DrawLAGrid()
         DrawLATrace()
     End Sub
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub cmdDecode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDecode.Click
 
         'Create and store decoded string, convert to byte array and load into bytevierwer
         Dim sString As String

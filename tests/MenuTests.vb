@@ -7,14 +7,14 @@ Public Class MenuTests
             form.Show()
             ' With no capture loaded, saving shows an error and writes nothing.
             form.sfdConfig.FileName = settings
-            Assert.Single(Dialogs.Shown(Sub() Dialogs.Handle(form, "sfcConfig_FileOk", New System.ComponentModel.CancelEventArgs())))
+            Assert.Single(Dialogs.Shown(Sub() Dialogs.Handle(form, "sfdConfig_FileOk", New System.ComponentModel.CancelEventArgs())))
             Assert.False(IO.File.Exists(settings))
 
             Assert.Empty(Dialogs.Open(form, Capture.Write(Enumerable.Range(0, 100).Select(Function(i) Math.Sin(i / 5.0)).ToArray())))
             form.Offset.Value = 250
             form.StartPoint.Value = 12
             form.xScale.SelectedIndex = 2
-            Assert.Empty(Dialogs.Shown(Sub() Dialogs.Handle(form, "sfcConfig_FileOk", New System.ComponentModel.CancelEventArgs())))
+            Assert.Empty(Dialogs.Shown(Sub() Dialogs.Handle(form, "sfdConfig_FileOk", New System.ComponentModel.CancelEventArgs())))
 
             ' Opening the settings reloads the capture, then restores position, offset and scales.
             form.Offset.Value = 100
@@ -63,7 +63,7 @@ Public Class MenuTests
     Public Sub DecodeShowsTheSampleTextBytes()
         Using form As New DSOXMLReader()
             form.Show()
-            Dialogs.Handle(form, "Button1_Click", EventArgs.Empty)
+            Dialogs.Handle(form, "cmdDecode_Click", EventArgs.Empty)
             Dim dump() As String = form.bv.Controls(0).Text.Split({Environment.NewLine}, StringSplitOptions.RemoveEmptyEntries)
             Assert.Equal("00000000  54 68 69 73 20 77 69 6C 6C 20 64 65 6D 6F 6E 73  This will demons", dump(0))
             Assert.Equal(7, dump.Length)
