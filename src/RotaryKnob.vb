@@ -47,11 +47,10 @@ Public Class RotaryKnob
     ''' </summary>
     Private locked As Boolean = False
     Dim melocked As Boolean = False
-    Dim knob1ismoving As Boolean = False
+    Dim knobismoving As Boolean = False
     Dim mouseangle As Integer
     Dim curmouseangle As Integer
     Dim knobstartangle As Integer
-    Dim oldmouseangle As Integer
     Private knob As Bitmap
     ''' <summary>
     ''' Gets or sets value that indicates weither limits is enabled or not
@@ -115,7 +114,7 @@ Public Class RotaryKnob
         End Set
     End Property
 
-    Private Sub UserControl1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RotaryKnob_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
@@ -148,29 +147,29 @@ Public Class RotaryKnob
         UpdateStyles()
     End Sub
 
-    Private Sub UserControl11_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub RotaryKnob_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         Dim KX, KY As Integer
         KX = (Width / 2)
         KY = (Height / 2)
-        If knob1ismoving = False Then
+        If knobismoving = False Then
             knobstartangle = (cur_ang)
             curmouseangle = 0
             ' Atan2 returns -pi to pi. Multiplying by 180/pi and adding 180 maps the pointer to 0
             ' to 360 degrees around the centre.
-            mouseangle = CInt(Atan2(e.Y - KY, e.X - KX) * 57.29577951308232) + 180
-            knob1ismoving = True
+            mouseangle = CInt(Atan2(e.Y - KY, e.X - KX) * (180 / PI)) + 180
+            knobismoving = True
         End If
 
-        If melocked = True Then knob1ismoving = False
+        If melocked = True Then knobismoving = False
 
     End Sub
-    Private Sub UserControl11_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub RotaryKnob_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         Dim KX, KY, newmouseangle, dt As Integer
 
-        If knob1ismoving = True Then
+        If knobismoving = True Then
             KX = (Width / 2)
             KY = (Height / 2)
-            newmouseangle = CInt(Atan2(e.Y - KY, e.X - KX) * 57.29577951308232) + 180
+            newmouseangle = CInt(Atan2(e.Y - KY, e.X - KX) * (180 / PI)) + 180
             dt = (newmouseangle - mouseangle)
             ' Of the turns that give this pointer angle, the one nearest the last move is taken, so
             ' crossing the left side, where the angle wraps between 0 and 360, turns no full circle.
@@ -192,8 +191,8 @@ Public Class RotaryKnob
             RaiseEvent ValueChanged(Int(angle / 30))
         End If
     End Sub
-    Private Sub UserControl11_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
-        knob1ismoving = False
+    Private Sub RotaryKnob_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
+        knobismoving = False
     End Sub
     Private Sub RotaryKnob_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
         If e.Delta > 0 Then

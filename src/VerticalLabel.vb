@@ -42,7 +42,7 @@ Public Class VerticalLabel
     ''' <summary>
     ''' The caption's position depends on the height, so every resize needs a repaint.
     ''' </summary>
-    Private Sub VTextBox_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub VerticalLabel_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         MyBase.Invalidate()
     End Sub
 
