@@ -35,7 +35,6 @@ Public Class DSOValueConverters
         ''' </summary>
         Private Shared ReadOnly magToPrefix As Dictionary(Of Integer, Char)
         Private Shared ReadOnly prefixToMag As Dictionary(Of Char, Integer)
-        Private Shared parser As Regex
 
 
         Shared Sub New()
@@ -91,7 +90,7 @@ Public Class DSOValueConverters
                 ' Floor rounds toward negative infinity, so values below one step down a whole
                 ' prefix: log10(0.05) / 3 is about -0.43, giving -3.
                 exp = CInt(Math.Floor(Math.Log10(Math.Abs(value)) / 3)) * 3
-                sigdigs = CDbl(value / (10 ^ exp))
+                sigdigs = value / (10 ^ exp)
             End If
         End Sub
 
@@ -129,21 +128,20 @@ Public Class DSOValueConverters
                 Return String.Format(s, Me.mSigDigs, p, Me.Unit, Me.Value)
             End Get
             Set(value As String)
-                Dim f As String = value
-                Dim num As String = String.Empty
-                Dim sig As String = String.Empty
+                Dim sign As String = String.Empty
+                Dim digits As String = String.Empty
                 Dim pre As String = String.Empty
 
                 ' Digits and points collect into the mantissa, plus and minus into the sign,
                 ' and every other character into the prefix text, whatever its position.
-                For i As Integer = 0 To f.Length - 1
-                    Dim s As String = f.Substring(i, 1)
+                For i As Integer = 0 To value.Length - 1
+                    Dim s As String = value.Substring(i, 1)
                     If IsNumeric(s) OrElse s = "." Then
                         'attempt to parse a number
-                        sig &= s
+                        digits &= s
                     ElseIf "+-".Contains(s) Then
                         'orient number parser
-                        num &= s
+                        sign &= s
                     Else
                         'accumulate all other characters so that we can attempt to parse a unit prefix
                         pre &= s
@@ -157,7 +155,7 @@ Public Class DSOValueConverters
                     ' "2.1kHz" leaves "k" and "5 MHz" leaves "M"; the space Formatted writes is trimmed.
                     .Prefix = Regex.Replace(pre, Me.Unit, String.Empty, RegexOptions.IgnoreCase).Trim
                     ' Double.Parse throws FormatException when no digits were found.
-                    .SigDigs = Double.Parse(num & sig)
+                    .SigDigs = Double.Parse(sign & digits)
                 End With
 
             End Set

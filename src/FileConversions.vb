@@ -145,7 +145,6 @@ Public Class FileConversions
                         oFileStream.Close()
                     End Using
 
-                    Dim strSQL As String
                     Dim strConnection As String
 
                     Dim oOleDBConnectionBuilder As New OleDbConnectionStringBuilder
@@ -177,8 +176,8 @@ Public Class FileConversions
 
                         ' OLE DB binds "?" placeholders by position, not by name. The parameters
                         ' must therefore be added in the column order of the Points table.
-                        Dim strSampleInfoSQL As String = "INSERT INTO [Points$] VALUES(?, ?, ?)"
-                        Using oCommand As New OleDbCommand(strSampleInfoSQL, oConnection)
+                        Dim strPointsSQL As String = "INSERT INTO [Points$] VALUES(?, ?, ?)"
+                        Using oCommand As New OleDbCommand(strPointsSQL, oConnection)
 
                             Dim oParameterIndex As New OleDbParameter("[Index]", OleDbType.Integer)
                             Dim oParameterTime As New OleDbParameter("[Time]", OleDbType.Double)
@@ -204,8 +203,8 @@ Public Class FileConversions
 
                         ' The thirteen placeholders match the thirteen parameters below and the
                         ' thirteen columns of SampleInfo, in the same order.
-                        Dim strSQLTraces As String = "INSERT INTO [SampleInfo$] VALUES(?,?,?,?,?,?,?,?,?,?,?,?,?)"
-                        Using oCommand As New OleDbCommand(strSQLTraces, oConnection)
+                        Dim strSampleInfoSQL As String = "INSERT INTO [SampleInfo$] VALUES(?,?,?,?,?,?,?,?,?,?,?,?,?)"
+                        Using oCommand As New OleDbCommand(strSampleInfoSQL, oConnection)
                             ' Original File
                             oCommand.Parameters.AddRange(New OleDbParameter() {
                                 New OleDbParameter("[Original File]", moCapturedData.ProfileInfo.Filename), _
