@@ -66,7 +66,6 @@ Public Class ConfigLoader
     ''' Writes the same element names LoadXMLFile looks up. Any exception returns False.
     ''' </summary>
     Public Function SaveXMLFile(ByVal strFilename As String, ByVal Settings As ConfigData) As Boolean
-        Dim ObjConfigDoc As XmlDocument = New XmlDocument()
         Dim bReturn As Boolean = True
 
         Try

@@ -21,8 +21,8 @@ Public Class DSOXMLReader
             txtVoltDiv.Text = moCapturedData.ProfileInfo.voltageDiv.Formatted
             txtTimeDiv.Text = moCapturedData.ProfileInfo.timeDiv.Formatted
             If (moCapturedData.ProfileInfo.sampleDiv IsNot Nothing) Then txtSampleDiv.Text = moCapturedData.ProfileInfo.sampleDiv.Formatted
-            txtFirmware.Text = moCapturedData.ProfileInfo.firmware.ToString
-            txtFileNumber.Text = moCapturedData.ProfileInfo.fileNumber.ToString
+            txtFirmware.Text = moCapturedData.ProfileInfo.firmware
+            txtFileNumber.Text = moCapturedData.ProfileInfo.fileNumber
             txtTriggerIndex.Text = moCapturedData.ProfileInfo.triggerIndex.ToString
             txtSampleCount.Text = moCapturedData.ProfileInfo.sampleCount.ToString
             txtTimeRange.Text = moCapturedData.ProfileInfo.timeRange.ToString
@@ -194,9 +194,7 @@ Public Class DSOXMLReader
                             iOffset = 200
                         End If
 
-                        Dim scopeColour As System.Drawing.Color = moTraceConfigs(iSelectStage).LAColour
-
-                        Using SelectPen As New Pen(scopeColour, 1)
+                        Using SelectPen As New Pen(moTraceConfigs(iSelectStage).LAColour, 1)
 
                             'first trace, set inital settings (left side of display)
                             If (moPointData.Value.Item(LAStartPoint.Value).Val >= LogicLevel.Value) Then
@@ -355,8 +353,7 @@ Public Class DSOXMLReader
 
                     If (moTraceConfigs(trace).DrawTrace) Then
 
-                        Dim scopeColour As System.Drawing.Color = moTraceConfigs(trace).ScopeColour
-                        Using TracePen As New Pen(scopeColour, 1)
+                        Using TracePen As New Pen(moTraceConfigs(trace).ScopeColour, 1)
 
                             ' The screen y axis grows downward, so values are subtracted from the
                             ' 400 px height. Offset lifts the zero level, which lands at y = 400 -
@@ -466,7 +463,7 @@ Public Class DSOXMLReader
                         Dim FFTDecibel As Double() = FFT.Transform(yData).Decibel
                         ' The second argument is the sample rate in samples per second. For
                         ' example, 1000 samples over 0.01 s give 100000.
-                        RenderEngine.RenderFrequencyDomain(FFTDisplayDecibel, CInt(moCapturedData.ProfileInfo.sampleCount / moCapturedData.ProfileInfo.timeRange), FFT.Transform(yData).Decibel, traceColour)
+                        RenderEngine.RenderFrequencyDomain(FFTDisplayDecibel, CInt(moCapturedData.ProfileInfo.sampleCount / moCapturedData.ProfileInfo.timeRange), FFTDecibel, traceColour)
                         RenderEngine.RenderFrequencyDomain(FFTDisplayMagnitude, CInt(moCapturedData.ProfileInfo.sampleCount / moCapturedData.ProfileInfo.timeRange), FFT.Transform(yData).Magnitude, traceColour)
 
                     End If
@@ -507,7 +504,6 @@ Public Class DSOXMLReader
 
                 End Using
 
-                Dim drawpen As Color
                 Dim ScaleXString, ScaleYString As String
 
                 Using p As Pen = New Pen(Color.FromArgb(50, 50, 50), 1)
@@ -703,7 +699,7 @@ Public Class DSOXMLReader
         ofdData.DefaultExt = "*.XML"
         ofdData.Filter = "DSO Nano XML (*.XML)|*.XML"
 
-        Dim result As DialogResult = ofdData.ShowDialog
+        ofdData.ShowDialog()
 
     End Sub
     Private Sub ofdData_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ofdData.FileOk
@@ -765,12 +761,12 @@ Public Class DSOXMLReader
     End Sub
     Private Sub OpenConfigurationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenConfigurationToolStripMenuItem.Click
 
-        Dim result As DialogResult = ofdConfig.ShowDialog
+        ofdConfig.ShowDialog()
 
     End Sub
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
 
-        Dim result As DialogResult = sfdConfig.ShowDialog
+        sfdConfig.ShowDialog()
 
     End Sub
     Private Sub sfdConfig_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles sfdConfig.FileOk

@@ -373,7 +373,7 @@ Public Class FileConversions
                         sbMYSB.Append(oPoint.Seq.ToString & ",")
                         ' The offset here is in samples, not seconds. Seq 150 with triggerIndex
                         ' 100 gives 50.
-                        sbMYSB.Append(CDbl(oPoint.Seq - moCapturedData.ProfileInfo.triggerIndex).ToString & ",")
+                        sbMYSB.Append((oPoint.Seq - moCapturedData.ProfileInfo.triggerIndex).ToString & ",")
                         sbMYSB.Append(oPoint.Val.ToString & vbCrLf)
                     Next
 
@@ -391,7 +391,7 @@ Public Class FileConversions
                     For Each oPoint As SampleLoader.DataPoint In moCapturedData.Traces(0).Value
                         sbMYSB.Append(oPoint.Seq.ToString & vbTab)
                         ' Same layout as the CSV branch, with tabs in place of commas.
-                        sbMYSB.Append(CDbl(oPoint.Seq - moCapturedData.ProfileInfo.triggerIndex).ToString & vbTab)
+                        sbMYSB.Append((oPoint.Seq - moCapturedData.ProfileInfo.triggerIndex).ToString & vbTab)
                         sbMYSB.Append(oPoint.Val.ToString & vbCrLf)
                     Next
 

@@ -74,7 +74,7 @@ Public Class RenderEngine
 
         For column As Integer = 0 To PicWidth - 1
             'check negative infinity, positive infinity and min/max and assign zero if any fail
-            Dim y As Double = CDbl(FFTResults(CInt(Truncate((FFTResults.Length / PicWidth) * column))))
+            Dim y As Double = FFTResults(CInt(Truncate((FFTResults.Length / PicWidth) * column)))
             ' Non-finite values and the Double extremes are drawn as zero.
             If (y = Double.NegativeInfinity) OrElse (y = Double.PositiveInfinity) OrElse (y = Double.MinValue) OrElse (y = Double.MaxValue) Then
                 y = 0.0

@@ -314,23 +314,23 @@ Public Class SampleLoader : Implements IDisposable
             temp.Traces = New List(Of SampleLoader.Points)
             temp.ProfileInfo = New SampleLoader.Profile
             'Profile
-            temp.ProfileInfo.triggerMode = New DSOValueConverters.FormatDSOtriggerMode(CStr(ProfileNode(0)("triggerMode").InnerText))
-            temp.ProfileInfo.triggerKind = New DSOValueConverters.FormatDSOtriggerKind(CStr(ProfileNode(0)("triggerKind").InnerText))
+            temp.ProfileInfo.triggerMode = New DSOValueConverters.FormatDSOtriggerMode(ProfileNode(0)("triggerMode").InnerText)
+            temp.ProfileInfo.triggerKind = New DSOValueConverters.FormatDSOtriggerKind(ProfileNode(0)("triggerKind").InnerText)
             ' Voltages and times are parsed from their SI text by the formatter constructors,
             ' which throw on text they cannot read.
-            temp.ProfileInfo.triggerLevel = New DSOValueConverters.FormatDSOVoltage(CStr(ProfileNode(0)("triggerLevel").InnerText))
+            temp.ProfileInfo.triggerLevel = New DSOValueConverters.FormatDSOVoltage(ProfileNode(0)("triggerLevel").InnerText)
 
-            temp.ProfileInfo.triggerSensitivity = New DSOValueConverters.FormatDSOVoltage(CStr(ProfileNode(0)("triggerSensitivity").InnerText))
-            temp.ProfileInfo.attenuation = New DSOValueConverters.FormatDSOAttenuation(CStr(ProfileNode(0)("attenuation").InnerText))
+            temp.ProfileInfo.triggerSensitivity = New DSOValueConverters.FormatDSOVoltage(ProfileNode(0)("triggerSensitivity").InnerText)
+            temp.ProfileInfo.attenuation = New DSOValueConverters.FormatDSOAttenuation(ProfileNode(0)("attenuation").InnerText)
             ' The raw attenuation text is kept alongside the parsed form.
-            temp.ProfileInfo.AttenuationString = CStr(ProfileNode(0)("attenuation").InnerText)
-            temp.ProfileInfo.voltageDiv = New DSOValueConverters.FormatDSOVoltage(CStr(ProfileNode(0)("voltageDiv").InnerText))
-            temp.ProfileInfo.timeDiv = New DSOValueConverters.FormatDSOTime(CStr(ProfileNode(0)("timeDiv").InnerText))
+            temp.ProfileInfo.AttenuationString = ProfileNode(0)("attenuation").InnerText
+            temp.ProfileInfo.voltageDiv = New DSOValueConverters.FormatDSOVoltage(ProfileNode(0)("voltageDiv").InnerText)
+            temp.ProfileInfo.timeDiv = New DSOValueConverters.FormatDSOTime(ProfileNode(0)("timeDiv").InnerText)
             ' sampleDiv is optional and stays Nothing when absent.
-            If ProfileNode(0)("sampleDiv") IsNot Nothing Then temp.ProfileInfo.sampleDiv = New DSOValueConverters.FormatDSOTime(CStr(ProfileNode(0)("sampleDiv").InnerText))
+            If ProfileNode(0)("sampleDiv") IsNot Nothing Then temp.ProfileInfo.sampleDiv = New DSOValueConverters.FormatDSOTime(ProfileNode(0)("sampleDiv").InnerText)
 
-            temp.ProfileInfo.firmware = CStr(ProfileNode(0)("firmware").InnerText)
-            temp.ProfileInfo.fileNumber = CStr(ProfileNode(0)("fileNumber").InnerText)
+            temp.ProfileInfo.firmware = ProfileNode(0)("firmware").InnerText
+            temp.ProfileInfo.fileNumber = ProfileNode(0)("fileNumber").InnerText
             temp.ProfileInfo.triggerIndex = CInt(ProfileNode(0)("triggerIndex").InnerText)
             temp.ProfileInfo.sampleCount = CInt(ProfileNode(0)("sampleCount").InnerText)
             temp.ProfileInfo.timeRange = CDbl(ProfileNode(0)("timeRange").InnerText)
