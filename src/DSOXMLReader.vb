@@ -460,11 +460,11 @@ Public Class DSOXMLReader
                         Next
 
                         'calculate the spectrum
-                        Dim FFTDecibel As Double() = FFT.Transform(yData).Decibel
+                        Dim FFTSpectrum As FFT.FFTResults = FFT.Transform(yData)
                         ' The second argument is the sample rate in samples per second. For
                         ' example, 1000 samples over 0.01 s give 100000.
-                        RenderEngine.RenderFrequencyDomain(FFTDisplayDecibel, CInt(moCapturedData.ProfileInfo.sampleCount / moCapturedData.ProfileInfo.timeRange), FFTDecibel, traceColour)
-                        RenderEngine.RenderFrequencyDomain(FFTDisplayMagnitude, CInt(moCapturedData.ProfileInfo.sampleCount / moCapturedData.ProfileInfo.timeRange), FFT.Transform(yData).Magnitude, traceColour)
+                        RenderEngine.RenderFrequencyDomain(FFTDisplayDecibel, CInt(moCapturedData.ProfileInfo.sampleCount / moCapturedData.ProfileInfo.timeRange), FFTSpectrum.Decibel, traceColour)
+                        RenderEngine.RenderFrequencyDomain(FFTDisplayMagnitude, CInt(moCapturedData.ProfileInfo.sampleCount / moCapturedData.ProfileInfo.timeRange), FFTSpectrum.Magnitude, traceColour)
 
                     End If
 
